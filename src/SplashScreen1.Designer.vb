@@ -1,0 +1,164 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SplashScreen1
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+    Friend WithEvents ApplicationTitle As System.Windows.Forms.Label
+    Friend WithEvents Version As System.Windows.Forms.Label
+    Friend WithEvents Copyright As System.Windows.Forms.Label
+    Friend WithEvents MainLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DetailsLayoutPanel As System.Windows.Forms.TableLayoutPanel
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+		Dim resources As ComponentModel.ComponentResourceManager = New ComponentModel.ComponentResourceManager(GetType(SplashScreen1))
+		Me.MainLayoutPanel = New System.Windows.Forms.TableLayoutPanel()
+		Me.DetailsLayoutPanel = New System.Windows.Forms.TableLayoutPanel()
+		Me.Version = New System.Windows.Forms.Label()
+		Me.Copyright = New System.Windows.Forms.Label()
+		Me.ApplicationTitle = New System.Windows.Forms.Label()
+		Me.lblChecking = New System.Windows.Forms.Label()
+		Me.picboxProgress = New System.Windows.Forms.PictureBox()
+		Me.MainLayoutPanel.SuspendLayout()
+		Me.DetailsLayoutPanel.SuspendLayout()
+		CType(Me.picboxProgress, System.ComponentModel.ISupportInitialize).BeginInit()
+		Me.SuspendLayout()
+		'
+		'MainLayoutPanel
+		'
+		Me.MainLayoutPanel.BackgroundImage = CType(resources.GetObject("MainLayoutPanel.BackgroundImage"), System.Drawing.Image)
+		Me.MainLayoutPanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+		Me.MainLayoutPanel.ColumnCount = 2
+		Me.MainLayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 227.0!))
+		Me.MainLayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 269.0!))
+		Me.MainLayoutPanel.Controls.Add(Me.DetailsLayoutPanel, 1, 3)
+		Me.MainLayoutPanel.Controls.Add(Me.ApplicationTitle, 1, 2)
+		Me.MainLayoutPanel.Controls.Add(Me.lblChecking, 1, 0)
+		Me.MainLayoutPanel.Controls.Add(Me.picboxProgress, 1, 1)
+		Me.MainLayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
+		Me.MainLayoutPanel.Location = New System.Drawing.Point(0, 0)
+		Me.MainLayoutPanel.Name = "MainLayoutPanel"
+		Me.MainLayoutPanel.RowCount = 4
+		Me.MainLayoutPanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 115.0!))
+		Me.MainLayoutPanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 25.0!))
+		Me.MainLayoutPanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 74.0!))
+		Me.MainLayoutPanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 82.0!))
+		Me.MainLayoutPanel.Size = New System.Drawing.Size(496, 303)
+		Me.MainLayoutPanel.TabIndex = 0
+		'
+		'DetailsLayoutPanel
+		'
+		Me.DetailsLayoutPanel.Anchor = System.Windows.Forms.AnchorStyles.None
+		Me.DetailsLayoutPanel.BackColor = System.Drawing.Color.Transparent
+		Me.DetailsLayoutPanel.ColumnCount = 1
+		Me.DetailsLayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 247.0!))
+		Me.DetailsLayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 142.0!))
+		Me.DetailsLayoutPanel.Controls.Add(Me.Version, 0, 0)
+		Me.DetailsLayoutPanel.Controls.Add(Me.Copyright, 0, 1)
+		Me.DetailsLayoutPanel.Location = New System.Drawing.Point(238, 219)
+		Me.DetailsLayoutPanel.Name = "DetailsLayoutPanel"
+		Me.DetailsLayoutPanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 33.0!))
+		Me.DetailsLayoutPanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 33.0!))
+		Me.DetailsLayoutPanel.Size = New System.Drawing.Size(247, 79)
+		Me.DetailsLayoutPanel.TabIndex = 1
+		'
+		'Version
+		'
+		Me.Version.Anchor = System.Windows.Forms.AnchorStyles.None
+		Me.Version.BackColor = System.Drawing.Color.Transparent
+		Me.Version.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Version.Location = New System.Drawing.Point(3, 9)
+		Me.Version.Name = "Version"
+		Me.Version.Size = New System.Drawing.Size(241, 20)
+		Me.Version.TabIndex = 1
+		Me.Version.Text = "Version {0}.{1:00}"
+		'
+		'Copyright
+		'
+		Me.Copyright.Anchor = System.Windows.Forms.AnchorStyles.None
+		Me.Copyright.BackColor = System.Drawing.Color.Transparent
+		Me.Copyright.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Copyright.Location = New System.Drawing.Point(3, 39)
+		Me.Copyright.Name = "Copyright"
+		Me.Copyright.Size = New System.Drawing.Size(241, 40)
+		Me.Copyright.TabIndex = 2
+		Me.Copyright.Text = "Copyright"
+		'
+		'ApplicationTitle
+		'
+		Me.ApplicationTitle.Anchor = System.Windows.Forms.AnchorStyles.None
+		Me.ApplicationTitle.BackColor = System.Drawing.Color.Transparent
+		Me.ApplicationTitle.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.ApplicationTitle.Location = New System.Drawing.Point(238, 143)
+		Me.ApplicationTitle.Name = "ApplicationTitle"
+		Me.ApplicationTitle.Size = New System.Drawing.Size(247, 67)
+		Me.ApplicationTitle.TabIndex = 0
+		Me.ApplicationTitle.Text = "Application Title"
+		Me.ApplicationTitle.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+		'
+		'lblChecking
+		'
+		Me.lblChecking.Anchor = System.Windows.Forms.AnchorStyles.None
+		Me.lblChecking.BackColor = System.Drawing.Color.Transparent
+		Me.lblChecking.Font = New System.Drawing.Font("Arial Rounded MT Bold", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.lblChecking.Location = New System.Drawing.Point(238, 0)
+		Me.lblChecking.Name = "lblChecking"
+		Me.lblChecking.Size = New System.Drawing.Size(247, 115)
+		Me.lblChecking.TabIndex = 2
+		Me.lblChecking.Text = "Checking for new version..."
+		Me.lblChecking.TextAlign = System.Drawing.ContentAlignment.BottomLeft
+		Me.lblChecking.Visible = False
+		'
+		'picboxProgress
+		'
+		Me.picboxProgress.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+		Me.picboxProgress.BackColor = System.Drawing.SystemColors.ButtonHighlight
+		Me.picboxProgress.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+		Me.picboxProgress.Image = My.Resources.Resources.ajax_loading_bar
+		Me.picboxProgress.Location = New System.Drawing.Point(230, 118)
+		Me.picboxProgress.Name = "picboxProgress"
+		Me.picboxProgress.Size = New System.Drawing.Size(263, 19)
+		Me.picboxProgress.TabIndex = 3
+		Me.picboxProgress.TabStop = False
+		Me.picboxProgress.Visible = False
+		'
+		'SplashScreen1
+		'
+		Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+		Me.ClientSize = New System.Drawing.Size(496, 303)
+		Me.ControlBox = False
+		Me.Controls.Add(Me.MainLayoutPanel)
+		Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+		Me.MaximizeBox = False
+		Me.MinimizeBox = False
+		Me.Name = "SplashScreen1"
+		Me.ShowInTaskbar = False
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+		Me.MainLayoutPanel.ResumeLayout(False)
+		Me.DetailsLayoutPanel.ResumeLayout(False)
+		CType(Me.picboxProgress, System.ComponentModel.ISupportInitialize).EndInit()
+		Me.ResumeLayout(False)
+
+	End Sub
+	Friend WithEvents lblChecking As Label
+	Friend WithEvents picboxProgress As PictureBox
+End Class
