@@ -903,7 +903,7 @@ READERROR:
             ' touched. This must run before the rewrite steps, because File.CreateText fails on a
             ' read-only file and those steps skip failures silently.
             If (currentFilesAttributes = (currentFilesAttributes Or System.IO.FileAttributes.ReadOnly)) Then
-                currentFilesAttributes = ContentPrep.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
+                currentFilesAttributes = Form1.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
                 System.IO.File.SetAttributes(concept, currentFilesAttributes)
                 Console.WriteLine("The {0} file is no longer readonly.", concept)
             End If
@@ -914,7 +914,7 @@ READERROR:
         For Each conref In files
             currentFilesAttributes = System.IO.File.GetAttributes(conref)
             If (currentFilesAttributes = (currentFilesAttributes Or System.IO.FileAttributes.ReadOnly)) Then
-                currentFilesAttributes = ContentPrep.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
+                currentFilesAttributes = Form1.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
                 System.IO.File.SetAttributes(conref, currentFilesAttributes)
                 Console.WriteLine("The {0} file is no longer readonly.", conref)
             End If
@@ -925,7 +925,7 @@ READERROR:
         For Each image In files
             currentFilesAttributes = System.IO.File.GetAttributes(image)
             If (currentFilesAttributes = (currentFilesAttributes Or System.IO.FileAttributes.ReadOnly)) Then
-                currentFilesAttributes = ContentPrep.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
+                currentFilesAttributes = Form1.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
                 System.IO.File.SetAttributes(image, currentFilesAttributes)
                 Console.WriteLine("The {0} file is no longer readonly.", image)
             End If
@@ -936,7 +936,7 @@ READERROR:
         For Each map In files
             currentFilesAttributes = System.IO.File.GetAttributes(map)
             If (currentFilesAttributes = (currentFilesAttributes Or System.IO.FileAttributes.ReadOnly)) Then
-                currentFilesAttributes = ContentPrep.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
+                currentFilesAttributes = Form1.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
                 System.IO.File.SetAttributes(map, currentFilesAttributes)
                 Console.WriteLine("The {0} file is no longer readonly.", map)
             End If
@@ -947,7 +947,7 @@ READERROR:
         For Each reference In files
             currentFilesAttributes = System.IO.File.GetAttributes(reference)
             If (currentFilesAttributes = (currentFilesAttributes Or System.IO.FileAttributes.ReadOnly)) Then
-                currentFilesAttributes = ContentPrep.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
+                currentFilesAttributes = Form1.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
                 System.IO.File.SetAttributes(reference, currentFilesAttributes)
                 Console.WriteLine("The {0} file is no longer readonly.", reference)
             End If
@@ -958,7 +958,7 @@ READERROR:
         For Each task In files
             currentFilesAttributes = System.IO.File.GetAttributes(task)
             If (currentFilesAttributes = (currentFilesAttributes Or System.IO.FileAttributes.ReadOnly)) Then
-                currentFilesAttributes = ContentPrep.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
+                currentFilesAttributes = Form1.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
                 System.IO.File.SetAttributes(task, currentFilesAttributes)
                 Console.WriteLine("The {0} file is no longer readonly.", task)
             End If
@@ -968,7 +968,7 @@ READERROR:
         For Each topic In files
             currentFilesAttributes = System.IO.File.GetAttributes(topic)
             If (currentFilesAttributes = (currentFilesAttributes Or System.IO.FileAttributes.ReadOnly)) Then
-                currentFilesAttributes = ContentPrep.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
+                currentFilesAttributes = Form1.RemoveAttribute(currentFilesAttributes, System.IO.FileAttributes.ReadOnly)
                 System.IO.File.SetAttributes(topic, currentFilesAttributes)
                 Console.WriteLine("The {0} file is no longer readonly.", topic)
             End If
