@@ -75,6 +75,7 @@ Public Class frmUpdate
         End Using
 
         My.Computer.FileSystem.DeleteFile(versionInfoDownloadLocation)
+        Exit Sub
 
 Err_Handler:
         Select Case Err.Number
@@ -138,6 +139,7 @@ Err_Handler:
                 .Visible = False
             End With
         End If
+        Exit Sub
 
 Err_Handler:
         Select Case Err.Number
