@@ -179,6 +179,7 @@ Public Class frmHome
 
 #Region " Minimize Button "
     Private Sub btnMinimize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinimize.Click
+        Me.WindowState = FormWindowState.Minimized
     End Sub
     Private Sub btnMinimize_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMinimize.MouseEnter
         btnMinimize.BackgroundImage = My.Resources.minimize_enter
@@ -621,7 +622,8 @@ DITAOTBoom:
         If CancelStatus = False Then
             picWaitLoader.Visible = True
             lblPleaseWait.Visible = True
-            BackgroundWorker1.RunWorkerAsync()
+            ' Decided here, before the worker starts: an empty box, or the red prompt, is no folder.
+            LocationOfConvertFiles = Not (txtLocationOfConvertFiles.Text = "" Or txtLocationOfConvertFiles.Text = "Select the location of the files to convert.  -->")
             If LocationOfConvertFiles = False Then
                 picWaitLoader.Visible = False
                 lblPleaseWait.Visible = False
@@ -635,7 +637,7 @@ DITAOTBoom:
                 btnBeginConversion.Enabled = True
                 Exit Sub
             Else
-                'continue
+                BackgroundWorker1.RunWorkerAsync()
             End If
         ElseIf CancelStatus = True Then
             Exit Sub
@@ -798,7 +800,7 @@ DirRoutine_Err:
         ' Empty text, or the red prompt written by btnBeginConversion_Click, means no folder was
         ' chosen, and nothing is changed on disk.
         If txtLocationOfConvertFiles.Text = "" Or txtLocationOfConvertFiles.Text = "Select the location of the files to convert.  -->" Then
-            LocationOfConvertFiles = True
+            LocationOfConvertFiles = False
             Exit Sub
         Else
             'modules
@@ -1047,13 +1049,13 @@ READERROR:
             writer.WriteLine(data)
             writer.Close()
         Next
-        Dim findT As String = "href=""../topics/"""
+        Dim findT As String = "href=""../topics/"
         Dim rplceT As String = "type=""topic"" href="""
-        Dim findC As String = "href=""../concepts/"""
+        Dim findC As String = "href=""../concepts/"
         Dim rplceC As String = "type=""concept"" href="""
-        Dim findK As String = "href=""../tasks/"""
+        Dim findK As String = "href=""../tasks/"
         Dim rplceK As String = "type=""task"" href="""
-        Dim findR As String = "href=""../references/"""
+        Dim findR As String = "href=""../references/"
         Dim rplceR As String = "type=""reference"" href="""
         ' Drops the folder prefix from conrefs. For example, conref="../conrefs/shared.xml#s/p1"
         ' becomes conref="shared.xml#s/p1".
@@ -1072,7 +1074,7 @@ READERROR:
             data = data.Replace(findF, rplceF)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
-            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
+            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
             data = data.Replace("<body", "<conbody")
             data = data.Replace("/body>", "/conbody>")
             data = data.Replace("<topic", "<concept")
@@ -1103,7 +1105,7 @@ READERROR:
             data = data.Replace(findF, rplceF)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
-            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
+            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
             data = data.Replace("<body", "<conbody")
             data = data.Replace("/body>", "/conbody>")
             data = data.Replace("/topic>", "/concept>")
@@ -1129,7 +1131,7 @@ READERROR:
             data = data.Replace(findF, rplceF)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
-            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
+            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
             data = data.Replace("<body", "<conbody")
             data = data.Replace("/body>", "/conbody>")
             data = data.Replace("/topic>", "/concept>")
@@ -1155,7 +1157,7 @@ READERROR:
             data = data.Replace(findF, rplceF)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
-            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
+            data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
             data = data.Replace("<body", "<conbody")
             data = data.Replace("/body>", "/conbody>")
             data = data.Replace("/topic>", "/concept>")
@@ -1330,9 +1332,10 @@ READERROR:
             data = data.Replace("href=""../concepts/", "type=""concept"" href=""")
             data = data.Replace("href=""../tasks/", "type=""task"" href=""")
             data = data.Replace("href=""../references/", "type=""reference"" href=""")
-            ' Every ".dita" substring changes, so a reference to "sub.ditamap" becomes
-            ' "sub.xmlmap".
-            data = data.Replace(".dita", ".xml")
+            ' Only a .dita that ends a file name, followed by a quote or a #, changes, so a
+            ' reference to "sub.ditamap" keeps its name.
+            data = data.Replace(".dita""", ".xml""")
+            data = data.Replace(".dita#", ".xml#")
             writer = File.CreateText(map)
             writer.WriteLine(data)
             writer.Close()
