@@ -97,6 +97,7 @@ Public Class Form1
 
         'Check to see if user wanted to view tips at start up
         Dim tipsAtStartUp As Integer = GetSetting("SelvoTix DITA Tools", "Tips", "Startup")
+        If tipsAtStartUp = 1 Then frmTips.Show(Me)
 
         'Determine if a previously saved directory exists in order to get the location of files for Vasont Conversion
         Dim convertFileLocation As String = GetSetting("SelvoTix DITA Tools", "Locations", "Conversion")
@@ -125,8 +126,8 @@ Public Class Form1
     ''' The order of these steps matters. Renaming .dita to .xml comes first because every later
     ''' step only lists *.xml files. Read-only flags are cleared before any file is rewritten,
     ''' because File.CreateText cannot open a read-only file. Topic files are moved into concepts
-    ''' only after their text has been processed. Trailing .xml extensions are stripped last, once
-    ''' nothing else needs to find *.xml.
+    ''' before the content pass, so that they are processed as concepts. Trailing .xml extensions
+    ''' are stripped last, once nothing else needs to find *.xml.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         'Check to see if they specifically selected a location to convert files from
@@ -141,9 +142,9 @@ Public Class Form1
         Else
             ChangeFileExtensions()  'Changes .dita extension to .xml
             RemoveReadOnlyStatus()  'Removes the readonly status from files
+            MoveAllTopicFiles()
             ProcessContentFiles()   'Process .xml content files
             ReplaceGenericTopicId() 'Replace genericId with actual file name without the file extension name
-            MoveAllTopicFiles()
             ProcessDitamaps()
             RemoveXmlExtensions()   'Removes the .xml extension at the end of file names, leaving the extension intact
         End If
@@ -340,6 +341,7 @@ ErrorHandler:
         With Me
             .pnlInstaller.Visible = False
             .pnlConvert.Visible = False
+            .pnlDitaval.Visible = False
         End With
 
     End Sub
@@ -928,13 +930,13 @@ ErrorHandler:
         Next
 
         'Declare link variables for .xml files pointing to topic
-        Dim topicLink As String = "href=""../topics/"""
+        Dim topicLink As String = "href=""../topics/"
         Dim topicType As String = "type=""topic"" href="""
-        Dim conceptLink As String = "href=""../concepts/"""
+        Dim conceptLink As String = "href=""../concepts/"
         Dim conceptType As String = "type=""concept"" href="""
-        Dim taskLink As String = "href=""../tasks/"""
+        Dim taskLink As String = "href=""../tasks/"
         Dim taskType As String = "type=""task"" href="""
-        Dim refLink As String = "href=""../references/"""
+        Dim refLink As String = "href=""../references/"
         Dim refType As String = "type=""reference"" href="""
 
         'Declare conref variables for fixing the conrefs
@@ -1375,8 +1377,9 @@ ErrorHandler:
             ditamapText = ditamapText.Replace("href=""../tasks/", "type=""task"" href=""")
             ditamapText = ditamapText.Replace("href=""../references/", "type=""reference"" href=""")
 
-            'Change all .dita references to .xml
-            ditamapText = ditamapText.Replace(".dita", ".xml")
+            'Change the .dita that ends a file name to .xml; a .ditamap reference keeps its name
+            ditamapText = ditamapText.Replace(".dita""", ".xml""")
+            ditamapText = ditamapText.Replace(".dita#", ".xml#")
 
             'Write content back to the .ditamap file
             ditamapWriter = File.CreateText(ditamap)
