@@ -17,31 +17,37 @@ Module Module1
 
     End Sub
 
+    ' Deletes the named key, or the whole section where no key is given. A key or section that is
+    ' already gone is passed over.
     Public Sub DeleteSetting(ByVal AppName As String, _
     Optional ByVal Section As String = Nothing, _
     Optional ByVal Key As String = Nothing)
+        Try
+            Interaction.DeleteSetting(AppName, Section, Key)
+        Catch ex As ArgumentException
+        End Try
     End Sub
 
     'Checks the Registry for saved settings and sets them back to the Settings form.
     Public Sub LoadRegistrySettings()
 
-        ' The stored text is converted to Integer. 1 ticks the box and any other number clears it.
-        Dim cCheckUpdates As Integer = GetSetting("SelvoTix DITA Tools", "Updates", "Startup", "")
+        ' The stored text is converted to Integer. 1 ticks the box and any other number clears it;
+        ' a setting never saved reads as 0.
+        Dim cCheckUpdates As Integer = GetSetting("SelvoTix DITA Tools", "Updates", "Startup", "0")
         If cCheckUpdates = "1" Then
             frmSettings.cbCheckUpdatesOnStartup.Checked = True
         Else
             frmSettings.cbCheckUpdatesOnStartup.Checked = False
         End If
 
-        Dim cShowTips As Integer = GetSetting("SelvoTix DITA Tools", "Tips", "Startup", "")
+        Dim cShowTips As Integer = GetSetting("SelvoTix DITA Tools", "Tips", "Startup", "0")
         If cShowTips = 1 Then
             frmSettings.cbShowTipsonStartup.Checked = True
         Else
             frmSettings.cbShowTipsonStartup.Checked = False
         End If
 
-        ' From here on errors are skipped, so a failed read leaves that text box unchanged. The
-        ' two checkbox reads above are not covered.
+        ' From here on errors are skipped, so a failed read leaves that text box unchanged.
         On Error Resume Next
         ' Gets the Conversion Location
         Dim setConvert As String = GetSetting("SelvoTix DITA Tools", "Locations", "Conversion", "")
@@ -93,6 +99,9 @@ Module Module1
 
             Dim getStartupForm As String = GetSetting("SelvoTix DITA Tools", "Startup", _
     "StartupForm", "")
+            ' With Check for updates on startup ticked, the update window opens beside the main one.
+            If GetSetting("SelvoTix DITA Tools", "Updates", "Startup", "0") = "1" Then frmCheckForUpdate.Show()
+
             ' Only Form1 and FormHome start a form. An empty or any other stored value lets Main
             ' return without running one.
             If getStartupForm = "Form1" Then
