@@ -38,10 +38,11 @@ Public Class frmContentCrawler
                     txtDitamapContents.Text = txtDitamapContents.Text & "<" & xmlr.Name
                     If xmlr.HasAttributes Then
                         While xmlr.MoveToNextAttribute()
+                            txtDitamapContents.Text = txtDitamapContents.Text & " " & xmlr.Name & "=""" & xmlr.Value & """"
                         End While
                     End If
-                    ' Each start tag closes on a new line, e.g. "<map" then ">".
-                    txtDitamapContents.Text = txtDitamapContents.Text & vbCr & vbLf & ">"
+                    ' Each start tag closes with ">" and then a line break, e.g. <topicref href="a.xml">.
+                    txtDitamapContents.Text = txtDitamapContents.Text & ">" & vbCr & vbLf
                 Case XmlNodeType.Text
                     txtDitamapContents.Text = txtDitamapContents.Text & xmlr.Value
                 Case XmlNodeType.EndElement
