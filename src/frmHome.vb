@@ -606,9 +606,13 @@ DITAOTBoom:
             SaveSetting("SelvoTix DITA Tools", "Locations", "Conversion", txtLocationOfConvertFiles.Text)
         End If
 
+        ' Decided before the folders are checked and the worker starts: an empty box, or the red
+        ' prompt, is no folder.
+        LocationOfConvertFiles = Not (txtLocationOfConvertFiles.Text = "" Or txtLocationOfConvertFiles.Text = "Select the location of the files to convert.  -->")
+
         ' Sets ErrorsInCheckingFolders on a missing path, and CancelStatus when the user picks
         ' Cancel.
-        CheckFoldersAndFiles()
+        If LocationOfConvertFiles Then CheckFoldersAndFiles()
 
         If ErrorsInCheckingFolders = True Then
             MsgBox("The expected files or folders were not found in: " & txtLocationOfConvertFiles.Text & _
@@ -622,8 +626,6 @@ DITAOTBoom:
         If CancelStatus = False Then
             picWaitLoader.Visible = True
             lblPleaseWait.Visible = True
-            ' Decided here, before the worker starts: an empty box, or the red prompt, is no folder.
-            LocationOfConvertFiles = Not (txtLocationOfConvertFiles.Text = "" Or txtLocationOfConvertFiles.Text = "Select the location of the files to convert.  -->")
             If LocationOfConvertFiles = False Then
                 picWaitLoader.Visible = False
                 lblPleaseWait.Visible = False
