@@ -26,6 +26,8 @@ Public Class frmAddDitavalFilter
         Do Until streamer.EndOfStream
             lbProduct.Items.Add(streamer.ReadLine)
         Loop
+        ' Closing the response frees its connection for the next list.
+        streamer.Close()
 
     End Sub
 
@@ -38,6 +40,7 @@ Public Class frmAddDitavalFilter
         Do Until streamer.EndOfStream
             lbAudience.Items.Add(streamer.ReadLine)
         Loop
+        streamer.Close()
 
     End Sub
 
