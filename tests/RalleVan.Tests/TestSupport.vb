@@ -46,7 +46,7 @@ Friend Module TestSupport
                      Catch ex As Exception
                          failure = ExceptionDispatchInfo.Capture(ex)
                      End Try
-                     Dim forms As Object = Global.RalleVan.My.MyProject.Forms
+                     Dim forms As Object = TestSupport.Forms()
                      For Each field As FieldInfo In forms.GetType().GetFields()
                          Dim form = TryCast(field.GetValue(forms), Form)
                          If form IsNot Nothing Then form.Dispose()
@@ -59,6 +59,17 @@ Friend Module TestSupport
         done.Wait()
         If failure IsNot Nothing Then failure.Throw()
     End Sub
+
+    ''' <summary>The program's default form instances (frmUpdate, frmDitavalWizard, ...) on the UI thread.</summary>
+    Friend Function Forms() As Global.RalleVan.My.MyProject.MyForms
+        Return Global.RalleVan.My.MyProject.Forms
+    End Function
+
+    ''' <summary>Answers a folder browser with the given folder.</summary>
+    Friend Function ChooseFolder(ByVal dialog As Form, ByVal folder As String) As DialogResult
+        CType(dialog.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), FolderBrowserDialog).SelectedPath = folder
+        Return DialogResult.OK
+    End Function
 
     Friend Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "RalleVanTests", Path.GetRandomFileName())
@@ -127,7 +138,15 @@ Friend Class DialogAnswerer
                 Dim text As String = form.GetType().Name
                 If text = "MessageBoxForm" Then text = CStr(form.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form))
                 Seen.Add(text)
-                Dim result As DialogResult = answer(form, text)
+                AddHandler form.FormClosed, Sub() answered.Remove(form)
+                Dim result As DialogResult
+                Try
+                    result = answer(form, text)
+                Catch ex As Exception
+                    ' A failed check inside the modal loop closes the window and fails the test there.
+                    Seen.Add(ex.Message)
+                    result = DialogResult.Abort
+                End Try
                 If result <> DialogResult.None Then form.DialogResult = result
             End If
         Next
