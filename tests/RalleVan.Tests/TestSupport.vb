@@ -25,6 +25,9 @@ Friend Module TestSupport
     ''' closes every window and drops the program's default form instances.
     ''' </summary>
     Friend Sub RunProgram(ByVal body As Action)
+        ' Mono keeps each key opened under the path it was opened with: Main opens Startup with
+        ' doubled backslashes, so it is deleted under that path as well.
+        Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\\VB and VBA Program Settings\\SelvoTix DITA Tools\\Startup", False)
         Registry.CurrentUser.DeleteSubKeyTree(SettingsKey, False)
         Directory.SetCurrentDirectory(NewFolder())
         Directory.CreateDirectory("C:/temp")
