@@ -1,17 +1,21 @@
 Public Class SettingsTests
     Private Const App As String = "SelvoTix DITA Tools"
 
+    Private Shared Function Shown(ByVal settings As frmSettings) As String
+        Return String.Join("|", settings.cbCheckUpdatesOnStartup.Checked, settings.cbShowTipsonStartup.Checked, settings.txtDefaultConvertLocation.Text, settings.txtDefaultDitavalLocation.Text, settings.txtLocationOfDITAOT.Text)
+    End Function
+
     <Fact>
     Public Sub SettingsShowTheStoredValuesAndSaveThem_CancelKeepsThem()
         RunProgram(Sub()
                        SaveSetting(App, "Locations", "Conversion", "/content")
                        Dim home As New frmHome
                        home.Show()
-                       Dim shown As New List(Of String)
+                       Dim opened As New List(Of String)
                        Dim fill As Func(Of Form, String, DialogResult) =
                            Function(f, text)
                                Dim settings = CType(f, frmSettings)
-                               shown.Add(String.Join("|", settings.cbCheckUpdatesOnStartup.Checked, settings.cbShowTipsonStartup.Checked, settings.txtDefaultConvertLocation.Text, settings.txtDefaultDitavalLocation.Text, settings.txtLocationOfDITAOT.Text))
+                               opened.Add(Shown(settings))
                                settings.cbCheckUpdatesOnStartup.Checked = True
                                settings.cbShowTipsonStartup.Checked = True
                                settings.txtDefaultDitavalLocation.Text = "/ditavals"
@@ -23,14 +27,14 @@ Public Class SettingsTests
                            home.btnSettings.PerformClick()
                        End Using
                        Using answerer As New DialogAnswerer(Function(f, text)
-                                                                shown.Add(String.Join("|", CType(f, frmSettings).cbCheckUpdatesOnStartup.Checked, CType(f, frmSettings).cbShowTipsonStartup.Checked, CType(f, frmSettings).txtDefaultConvertLocation.Text, CType(f, frmSettings).txtDefaultDitavalLocation.Text, CType(f, frmSettings).txtLocationOfDITAOT.Text))
+                                                                opened.Add(Shown(CType(f, frmSettings)))
                                                                 CType(f, frmSettings).txtDefaultConvertLocation.Text = "/elsewhere"
                                                                 CType(f, frmSettings).btnCancel.PerformClick()
                                                                 Return DialogResult.None
                                                             End Function)
                            home.btnSettings.PerformClick()
                        End Using
-                       Assert.Equal({"False|False|/content||", "True|True|/content|/ditavals|/dita-ot"}, shown)
+                       Assert.Equal({"False|False|/content||", "True|True|/content|/ditavals|/dita-ot"}, opened)
                        Assert.Equal({"1", "1", "/content", "/ditavals", "/dita-ot"},
                                     {GetSetting(App, "Updates", "Startup"), GetSetting(App, "Tips", "Startup"), GetSetting(App, "Locations", "Conversion"), GetSetting(App, "Locations", "Ditaval"), GetSetting(App, "Locations", "DITAOT")})
                    End Sub)
