@@ -1,6 +1,7 @@
 Imports System.ComponentModel
 Imports System.Xml
 
+<Collection("Program")>
 Public Class ConversionTests
 
     ''' <summary>One file of each kind, linked the way DITA content in its seven folders is.</summary>

@@ -1,5 +1,6 @@
 Imports System.Xml
 
+<Collection("Program")>
 Public Class DitavalTests
 
     <Fact>

@@ -1,5 +1,6 @@
 Imports Microsoft.Win32
 
+<Collection("Program")>
 Public Class StartTests
 
     Private Shared Function FormsAtStart() As List(Of String)

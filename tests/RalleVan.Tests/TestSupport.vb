@@ -1,9 +1,23 @@
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
 Imports Microsoft.Win32
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+''' <summary>All test classes form one collection, run one after another, that stops the stand-in at its end.</summary>
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of DocsServerFixture)
+End Class
+
+Public Class DocsServerFixture
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StopServing()
+    End Sub
+End Class
 
 ''' <summary>
 ''' What the tests share: a working folder that holds C:/temp (the program's download target under
@@ -12,7 +26,6 @@ Imports Microsoft.Win32
 ''' </summary>
 Friend Module TestSupport
     Friend Const SettingsKey As String = "Software\VB and VBA Program Settings\SelvoTix DITA Tools"
-    Private Const Port As Integer = 8091
     Private server As Process
     Friend ServedFolder As String
 
@@ -37,7 +50,7 @@ Friend Module TestSupport
                                       For Each item As Action In work.GetConsumingEnumerable()
                                           item()
                                       Next
-                                  End Sub) With {.IsBackground = True}
+                                  End Sub) With {.IsBackground = True, .Name = "Program UI"}
             uiThread.SetApartmentState(ApartmentState.STA)
             uiThread.Start()
         End If
@@ -56,6 +69,12 @@ Friend Module TestSupport
                      Next
                      For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
                          form.Dispose()
+                     Next
+                     ' Messages still queued for the windows just destroyed are handled now, before X
+                     ' can hand their window ids to the next test's windows.
+                     For i = 1 To 5
+                         Application.DoEvents()
+                         Thread.Sleep(20)
                      Next
                      done.Set()
                  End Sub)
@@ -93,12 +112,19 @@ Friend Module TestSupport
                 Directory.CreateDirectory(Path.GetDirectoryName(copy))
                 IO.File.Copy(file, copy)
             Next
-            server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppContext.BaseDirectory, "DocsServer.exe") & """ " & Port & " """ & ServedFolder & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() server.Kill()
+            Dim probe As New TcpListener(IPAddress.Loopback, 0)
+            probe.Start()
+            Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
+            probe.Stop()
+            server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppContext.BaseDirectory, "DocsServer.exe") & """ " & port & " """ & ServedFolder & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             server.StandardOutput.ReadLine()
-            Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & Port)
+            Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port)
         End If
         If text IsNot Nothing Then IO.File.WriteAllText(Path.Combine(ServedFolder, relativePath), text)
+    End Sub
+
+    Friend Sub StopServing()
+        If server IsNot Nothing Then server.Kill()
     End Sub
 
     ''' <summary>Pumps the UI thread's messages until the condition holds, for at most 20 seconds.</summary>

@@ -1,3 +1,4 @@
+<Collection("Program")>
 Public Class VersionCheckTests
     Private Const DitaOtVersionInfo As String = "documentation.example/Help/SelvoTix_Tools/DITAOTInstaller/release/versioninfo.txt"
     Private Const ProgramVersionInfo As String = "documentation.example/Help/SelvoTix_Tools/RalleVan/release/versioninfo.txt"

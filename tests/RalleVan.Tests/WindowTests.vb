@@ -1,3 +1,4 @@
+<Collection("Program")>
 Public Class WindowTests
     Private Const App As String = "SelvoTix DITA Tools"
 
