@@ -8,8 +8,14 @@ dotnet build src/RalleVan.vbproj -nologo -v q
 dotnet build stubs/DocsServer/DocsServer.vbproj -nologo -v q
 mkdir -p run/C:/temp run/C:/DITA-OT/DITA-OT-TALLENEX
 # Mono's File.Exists does not map the backslashes of a relative path, though opening a file does:
-# the DITA-OT panel's existence check finds the version file through a link under its literal name.
-ln -sfn C:/DITA-OT/DITA-OT-TALLENEX/tallenex_version.txt 'run/C:\DITA-OT\DITA-OT-TALLENEX\\tallenex_version.txt'
+# the DITA-OT panel's existence check finds the version file through a link under its literal name,
+# laid only while the version file is there.
+link='run/C:\DITA-OT\DITA-OT-TALLENEX\\tallenex_version.txt'
+if [ -f run/C:/DITA-OT/DITA-OT-TALLENEX/tallenex_version.txt ]; then
+    ln -sfn C:/DITA-OT/DITA-OT-TALLENEX/tallenex_version.txt "$link"
+else
+    rm -f "$link"
+fi
 mono stubs/DocsServer/bin/Debug/net48/DocsServer.exe 8089 stubs/DocsServer/www > run/docs-server.log 2>&1 &
 trap "kill $!" EXIT
 cd run
