@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Starts the program on this Linux machine: builds it, runs the docs-server stand-in on
 # 127.0.0.1:8089 and runs the program under Mono (under Xvfb where no display is set) from run/,
-# the working folder that holds C:/temp, with http_proxy pointing the program at the stand-in.
+# the working folder that holds C:/temp, with http_proxy pointing the program at the stand-in and
+# FONTCONFIG_FILE at the stand-in for the Windows fonts.
 set -e
 cd "$(dirname "$0")"
 dotnet build src/RalleVan.vbproj -nologo -v q
@@ -18,6 +19,7 @@ else
 fi
 mono stubs/DocsServer/bin/Debug/net48/DocsServer.exe 8089 stubs/DocsServer/www > run/docs-server.log 2>&1 &
 trap "kill $!" EXIT
+export FONTCONFIG_FILE=$PWD/stubs/fonts.conf
 cd run
 export MONO_IOMAP=all http_proxy=http://127.0.0.1:8089
 if [ -n "$DISPLAY" ]; then
