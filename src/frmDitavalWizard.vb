@@ -5,8 +5,13 @@ Imports System.Xml
 ''' </summary>
 Public Class frmDitavalWizard
 
+    ''' <summary>
+    ''' Each filter gets a fresh dialog, which lists the server's products and audiences once.
+    ''' </summary>
     Private Sub btnAddFilter_Click(sender As Object, e As EventArgs) Handles btnAddFilter.Click
-        frmAddDitavalFilter.ShowDialog(Me)
+        Using addFilter As New frmAddDitavalFilter
+            addFilter.ShowDialog(Me)
+        End Using
     End Sub
 
     ''' <summary>
