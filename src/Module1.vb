@@ -100,7 +100,13 @@ Module Module1
             Dim getStartupForm As String = GetSetting("SelvoTix DITA Tools", "Startup", _
     "StartupForm", "")
             ' With Check for updates on startup ticked, the update window opens beside the main one.
-            If GetSetting("SelvoTix DITA Tools", "Updates", "Startup", "0") = "1" Then frmCheckForUpdate.Show()
+            ' TopMost is set after Show so that it stays above the main window that Run shows next.
+            If GetSetting("SelvoTix DITA Tools", "Updates", "Startup", "0") = "1" Then
+                With frmCheckForUpdate
+                    .Show()
+                    .TopMost = True
+                End With
+            End If
 
             ' Only Form1 and FormHome start a form. An empty or any other stored value lets Main
             ' return without running one.

@@ -13,7 +13,7 @@ Public Class WindowTests
                            AddHandler closer.Tick, Sub()
                                                        closer.Stop()
                                                        Dim check = Application.OpenForms.OfType(Of frmCheckForUpdate).SingleOrDefault()
-                                                       message = If(check Is Nothing, "none", check.lblMessage.Text)
+                                                       message = If(check Is Nothing, "none", check.lblMessage.Text & If(check.TopMost, "", " (behind the main window)"))
                                                        Application.OpenForms.OfType(Of frmHome).Single().Close()
                                                    End Sub
                            closer.Start()
