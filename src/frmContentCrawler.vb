@@ -52,4 +52,14 @@ Public Class frmContentCrawler
         End While
         Console.ReadLine()
     End Sub
+
+    Private Sub btnSaveLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveLog.Click
+        Using saveLog As New SaveFileDialog
+            saveLog.Title = "Please Name the Log"
+            saveLog.Filter = "Text Files|*.txt"
+            If saveLog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                File.WriteAllText(saveLog.FileName, txtDitamapContents.Text)
+            End If
+        End Using
+    End Sub
 End Class

@@ -93,6 +93,18 @@ Friend Module TestSupport
         Return DialogResult.OK
     End Function
 
+    ''' <summary>
+    ''' Answers a file dialog with the given file: Mono's file dialog takes a name only through its
+    ''' own Open or Save button, and reads any other closing as Cancel.
+    ''' </summary>
+    Friend Function ChooseFile(ByVal dialog As Form, ByVal file As String) As DialogResult
+        Dim owner As Object = dialog.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)
+        Dim part = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner)
+        CType(part("fileNameComboBox"), ComboBox).Text = file
+        dialog.BeginInvoke(Sub() CType(part("openSaveButton"), Button).PerformClick())
+        Return DialogResult.None
+    End Function
+
     Friend Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "RalleVanTests", Path.GetRandomFileName())
         Directory.CreateDirectory(folder)

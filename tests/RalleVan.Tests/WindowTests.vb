@@ -64,7 +64,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub ContentCrawlerListsTheMapsElementsWithTheirAttributes()
+    Public Sub ContentCrawlerListsTheMapsElementsWithTheirAttributes_SaveLogWritesTheListing()
         RunProgram(Sub()
                        Dim map As String = Path.Combine(NewFolder(), "m.ditamap")
                        IO.File.WriteAllText(map, "<map><title>Guide</title><topicref href=""a.xml""/><topicref href=""b.xml"" type=""task""/></map>")
@@ -80,6 +80,12 @@ Public Class WindowTests
                        crawler.btnCollectContent.PerformClick()
                        Assert.Equal("<map>" & vbCrLf & "<title>" & vbCrLf & "Guide</title><topicref href=""a.xml"">" & vbCrLf & "<topicref href=""b.xml"" type=""task"">" & vbCrLf & "</map>",
                                     crawler.txtDitamapContents.Text)
+
+                       Dim log As String = Path.Combine(NewFolder(), "crawl.txt")
+                       Using answerer As New DialogAnswerer(Function(f, text) ChooseFile(f, log))
+                           crawler.btnSaveLog.PerformClick()
+                       End Using
+                       Assert.Equal(crawler.txtDitamapContents.Text, IO.File.ReadAllText(log))
                    End Sub)
     End Sub
 
