@@ -87,9 +87,17 @@ Friend Module TestSupport
         Return Global.RalleVan.My.MyProject.Forms
     End Function
 
+    ''' <summary>
+    ''' Reads a private field of a Windows Forms object; a base class's field is found through the
+    ''' type that declares it.
+    ''' </summary>
+    Friend Function Field(ByVal target As Object, ByVal name As String, Optional ByVal declaredBy As Type = Nothing) As Object
+        Return If(declaredBy, target.GetType()).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    End Function
+
     ''' <summary>Answers a folder browser with the given folder.</summary>
     Friend Function ChooseFolder(ByVal dialog As Form, ByVal folder As String) As DialogResult
-        CType(dialog.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), FolderBrowserDialog).SelectedPath = folder
+        CType(Field(dialog, "owner"), FolderBrowserDialog).SelectedPath = folder
         Return DialogResult.OK
     End Function
 
@@ -98,10 +106,9 @@ Friend Module TestSupport
     ''' own Open or Save button, and reads any other closing as Cancel.
     ''' </summary>
     Friend Function ChooseFile(ByVal dialog As Form, ByVal file As String) As DialogResult
-        Dim owner As Object = dialog.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)
-        Dim part = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner)
-        CType(part("fileNameComboBox"), ComboBox).Text = file
-        dialog.BeginInvoke(Sub() CType(part("openSaveButton"), Button).PerformClick())
+        Dim owner As Object = Field(dialog, "owner")
+        CType(Field(owner, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = file
+        dialog.BeginInvoke(Sub() CType(Field(owner, "openSaveButton", GetType(FileDialog)), Button).PerformClick())
         Return DialogResult.None
     End Function
 
@@ -177,7 +184,7 @@ Friend Class DialogAnswerer
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             If form.Modal AndAlso form.Visible AndAlso answered.Add(form) Then
                 Dim text As String = form.GetType().Name
-                If text = "MessageBoxForm" Then text = CStr(form.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form))
+                If text = "MessageBoxForm" Then text = CStr(Field(form, "msgbox_text"))
                 Seen.Add(text)
                 AddHandler form.FormClosed, Sub() answered.Remove(form)
                 Dim result As DialogResult
