@@ -193,6 +193,7 @@ Public Class Form1
                     lblCurrentDITAVersion.Text = "Your current version: " & CurrentVersionText
                 End If
             End Using
+            btnCheckforDITAOTUpdate.Enabled = True
         Else
             'Set size of group box back to normal
             With grpDITAOTUpdates
@@ -278,6 +279,19 @@ Public Class Form1
         ' CancelStatus must be reset here. It is shared and keeps the value from the previous run,
         ' and CheckFoldersAndFiles sets it to True only on Cancel.
         CancelStatus = False
+
+        ' An empty box, or the red prompt, is no folder. The warning is given here, on the UI
+        ' thread, and neither the folder check nor the worker runs.
+        If txtLocationOfConvertFiles.Text = "" Or txtLocationOfConvertFiles.Text = "Select the location of the files to convert.  -->" Then
+            MsgBox("You must select the location of the files to convert.", MsgBoxStyle.Exclamation)
+            With txtLocationOfConvertFiles
+                .Text = "Select the location of the files to convert.  -->"
+                .TextAlign = HorizontalAlignment.Right
+                .ForeColor = Color.Red
+            End With
+            btnBeginConversion.Enabled = True
+            Exit Sub
+        End If
 
         'Check to see if folders and files are in place
         CheckFoldersAndFiles()
@@ -438,8 +452,8 @@ ErrorHandler:
 
 
     ''' <summary>
-    ''' This runs on the UI thread after DoWork returns. Only the success branch re-enables the
-    ''' button and hides the wait indicator; on error or cancel, only the progress bar is hidden.
+    ''' This runs on the UI thread after DoWork returns. Whatever the outcome, the button is
+    ''' re-enabled and the wait indicator hidden, so that a failed run can be started again.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
@@ -448,17 +462,17 @@ ErrorHandler:
 
         ToolStripProgressBar1.Visible = False
 
+        With Me
+            .btnBeginConversion.Enabled = True  'Enables the button to run background worker again
+            .picWaitLoader.Visible = False
+            .lblPleaseWait.Visible = False
+        End With
+
         If e.Error IsNot Nothing Then
             MessageBox.Show(e.Error.Message)
         ElseIf e.Cancelled Then
             MessageBox.Show("Task cancelled!")
         Else
-            With Me
-                .btnBeginConversion.Enabled = True  'Enables the button to run background worker again
-                .picWaitLoader.Visible = False
-                .lblPleaseWait.Visible = False
-            End With
-
             ToolStripProgressBar1.Visible = False
 
             dlgConversionComplete.ShowDialog()
@@ -472,7 +486,8 @@ ErrorHandler:
 
     ''' <summary>
     ''' Counts every top-level file of any type in the seven expected folders, creates any folder
-    ''' that is missing, and asks whether to go on. The answer is recorded in CancelStatus for
+    ''' that is missing, and asks whether to go on. A selected folder that does not exist is reported
+    ''' first, and only OK goes on. The answer is recorded in CancelStatus for
     ''' btnBeginConversion_Click.
     ''' </summary>
     Public Sub CheckFoldersAndFiles()
@@ -506,6 +521,7 @@ ErrorHandler:
         topicFiles = 0
 
         Dim selectedFilePath As New IO.DirectoryInfo(selectedFileLocation)
+        If Not selectedFilePath.Exists Then Err.Raise(76)
 
         'Check concepts folder
         folderPath = selectedFileLocation & "\concepts\"
@@ -627,7 +643,7 @@ ErrorHandler:
         Exit Sub
 
 ' 76 is the runtime's path-not-found code. OK resumes at the statement after the one that failed,
-' and Cancel leaves the method.
+' and Cancel stops the run, as does any other error, such as a path that is not valid.
 ErrorHandler:
         Select Case Err.Number
             Case 76
@@ -640,8 +656,14 @@ ErrorHandler:
                 If folderResponse = MsgBoxResult.Ok Then
                     Resume Next
                 ElseIf folderResponse = MsgBoxResult.Cancel Then
+                    btnBeginConversion.Enabled = True
+                    CancelStatus = True
                     Exit Sub
                 End If
+            Case Else
+                MsgBox(Err.Number & ": " & Err.Description)
+                btnBeginConversion.Enabled = True
+                CancelStatus = True
         End Select
     End Sub
 
@@ -823,10 +845,12 @@ ErrorHandler:
     ''' <summary>
     ''' This works in two passes. The first strips image folder prefixes in five folders. The second
     ''' rewrites links, the DOCTYPE, the root and body elements, and .dita references in concepts,
-    ''' references, tasks and topics.
+    ''' references, tasks and topics. A folder that is gone (topics, once MoveAllTopicFiles has
+    ''' emptied it) is passed over; a file that cannot be read or written stops the run, and the
+    ''' error reaches RunWorkerCompleted.
     ''' </summary>
     Public Sub ProcessContentFiles()
-        On Error Resume Next
+        On Error GoTo ErrorHandler
 
         'Declare variables
         Dim filesArray() As String
@@ -1035,7 +1059,8 @@ ErrorHandler:
             referenceText = referenceText.Replace("<body", "<conbody")
             referenceText = referenceText.Replace("/body>", "/conbody>")
 
-            'Change </topic> to </concept>
+            'Change <topic> and </topic> to <concept> and </concept>
+            referenceText = referenceText.Replace("<topic ", "<concept ")
             referenceText = referenceText.Replace("/topic>", "/concept>")
 
             'Change the DTD document name to concept.dtd
@@ -1087,7 +1112,8 @@ ErrorHandler:
             taskText = taskText.Replace("/body>", "/conbody>")
 
 
-            'Change </topic> to </concept>
+            'Change <topic> and </topic> to <concept> and </concept>
+            taskText = taskText.Replace("<topic ", "<concept ")
             taskText = taskText.Replace("/topic>", "/concept>")
 
             'Change the DTD document name to concept.dtd
@@ -1138,7 +1164,8 @@ ErrorHandler:
             topicText = topicText.Replace("<body", "<conbody")
             topicText = topicText.Replace("/body>", "/conbody>")
 
-            'Change </topic> to </concept>
+            'Change <topic> and </topic> to <concept> and </concept>
+            topicText = topicText.Replace("<topic ", "<concept ")
             topicText = topicText.Replace("/topic>", "/concept>")
 
             'Change the DTD document name to concept.dtd
@@ -1156,6 +1183,11 @@ ErrorHandler:
             topicReader.Close()
 
         Next    'next content file
+
+        Exit Sub
+ErrorHandler:
+        If Err.Number = 76 Then Resume Next
+        Throw Err.GetException()
     End Sub
 
     Public Sub ReplaceGenericTopicId()
@@ -1342,6 +1374,7 @@ ErrorHandler:
                 Exit Sub
             Case Else
                 'Unanticipated error
+                MsgBox(Err.Number & ": " & Err.Description)
         End Select
 
     End Sub
@@ -1571,8 +1604,8 @@ ErrorHandler:
 
     ''' <summary>
     ''' currentVersion is a path to a text file whose first line holds the installed version. That
-    ''' line is compared with every line of the downloaded list. The connection timeout here is 100
-    ''' ms.
+    ''' line is compared with every line of the downloaded list. The connection timeout here is 5
+    ''' seconds.
     ''' </summary>
     Private Sub CheckForNewVersionOfDITAOTInstaller(ByRef currentVersion As String, ByRef newVersionDownloadLink As String, ByRef versionInfoLink As String, ByRef versionInfoDownloadLocation As String)
         'Download file that has version info
@@ -1593,7 +1626,7 @@ ErrorHandler:
                                          String.Empty,
                                          String.Empty,
                                          True,
-                                         100,
+                                         5000,
                                          True)
 
         Using sr As StreamReader = New StreamReader(currentVersion)
@@ -1646,12 +1679,13 @@ ErrorHandler:
         My.Computer.FileSystem.DeleteFile(versionInfoDownloadLocation)
 
         Exit Sub
-' The handler only selects Case 0, so any error, including a missing local version file, ends the
-' method without a message.
+' Any error, such as a timeout or a missing local version file, is shown and ends the method.
 ErrorHandler:
         Select Case Err.Number
             Case 0
 
+            Case Else
+                MsgBox(Err.Number & ": " & Err.Description)
         End Select
     End Sub
 

@@ -283,6 +283,7 @@ Public Class frmHome
                     lblCurrentDITAVersion.Text = "Your current version: " & GlobalVariables.CurrentVersionText
                 End If
             End Using
+            btnCheckforDITAOTUpdate.Enabled = True
         Else
             If Not lblCurrentDITAVersion.Text = "Your current version is: None Found" Then
                 lblCurrentDITAVersion.Text = "Your current version is: None Found"
@@ -492,10 +493,10 @@ Public Class frmHome
         ' Downloads version info file from the Web site
         On Error GoTo DITAOTBoom
 
-        ' The arguments are: no credentials, a progress dialog shown, a 100 ms connection timeout,
-        ' and overwrite of any earlier copy. Any failure jumps to DITAOTBoom at the end, leaving
-        ' the panel unchanged with no message.
-        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, String.Empty, String.Empty, True, 100, True)
+        ' The arguments are: no credentials, a progress dialog shown, a 5 second connection timeout,
+        ' and overwrite of any earlier copy. Any failure jumps to DITAOTBoom at the end, which
+        ' leaves the panel unchanged and shows the error.
+        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, String.Empty, String.Empty, True, 5000, True)
 
         Dim sr As New StreamReader(currentVersion)
         Using sr
@@ -543,6 +544,7 @@ Public Class frmHome
 '  Kill the temporary file, they are temporary after all...
         My.Computer.FileSystem.DeleteFile(versionInfoDownloadLocation)
 DITAOTBoom:
+        If Err.Number <> 0 Then MsgBox(Err.Number & ": " & Err.Description)
     End Sub
 #End Region
 
@@ -681,6 +683,7 @@ READERROR:
         ' Reset so that a second run does not add to the first run's total.
         GlobalVariables.FilesFoundCount = 0
         di = New IO.DirectoryInfo(FolderPath)
+        If Not di.Exists Then Err.Raise(76)
 
         strFileList = FolderPath & "\concepts\"
         If IO.Directory.Exists(strFileList) Then
@@ -782,13 +785,13 @@ READERROR:
 ' Reached both by falling through after the question box and from a trapped error. Error 76 (path
 ' not found) is what tells the caller that the selected folder is missing.
 DirRoutine_Err:
-        On Error Resume Next
         Select Case Err.Number
             Case 0
                 Resume Next
             Case 76
                 ErrorsInCheckingFolders = True
         End Select
+        On Error Resume Next
 
     End Sub
 
@@ -818,19 +821,20 @@ DirRoutine_Err:
 
     ''' <summary>
     ''' Raised on the UI thread, so it may update controls. Errors inside the steps are handled
-    ''' there, so e.Error only carries what escapes them.
+    ''' there, so e.Error only carries what escapes them. Whatever the outcome, the button is
+    ''' re-enabled and the wait indicator hidden, so that a failed run can be started again.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        With Me
+            .btnBeginConversion.Enabled = True
+            .picWaitLoader.Visible = False
+            .lblPleaseWait.Visible = False
+        End With
         If Not e.Error Is Nothing Then
             MessageBox.Show(e.Error.Message)
         ElseIf e.Cancelled Then
             MessageBox.Show("Task cancelled!")
         Else
-            With Me
-                .btnBeginConversion.Enabled = True
-                .picWaitLoader.Visible = False
-                .lblPleaseWait.Visible = False
-            End With
             dlgConversionComplete.ShowDialog()
 
         End If
@@ -887,13 +891,13 @@ DirRoutine_Err:
         Next
         Exit Sub
 READERROR:
-        On Error Resume Next
         Select Case Err.Number
             Case 0
                 MsgBox(Err.Description)
             Case Else
                 MsgBox(Err.Number & ": " & Err.Description)
         End Select
+        On Error Resume Next
     End Sub
 
     Sub RemoveReadOnlyStatus()
@@ -982,11 +986,12 @@ READERROR:
     ''' <summary>
     ''' Two passes. The first strips "../images/" from every content folder, so
     ''' href="../images/fig1.png" becomes href="fig1.png". The second rewrites references and root
-    ''' elements. On Error Resume Next means a failing file doesn't stop the step, and nothing is
-    ''' reported.
+    ''' elements. A folder that is gone (topics, once MoveAllTopicFiles has deleted it) is passed
+    ''' over; a file that cannot be read or written stops the run, and the error reaches
+    ''' RunWorkerCompleted.
     ''' </summary>
     Sub ProcessContentFiles()
-        On Error Resume Next
+        On Error GoTo READERROR
         Dim files() As String
         Dim concept As String
         Dim reader As System.IO.StreamReader
@@ -1110,6 +1115,7 @@ READERROR:
             data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
             data = data.Replace("<body", "<conbody")
             data = data.Replace("/body>", "/conbody>")
+            data = data.Replace("<topic ", "<concept ")
             data = data.Replace("/topic>", "/concept>")
             data = data.Replace("topic.dtd", "concept.dtd")
             data = data.Replace(".dita""", ".xml""")
@@ -1136,6 +1142,7 @@ READERROR:
             data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
             data = data.Replace("<body", "<conbody")
             data = data.Replace("/body>", "/conbody>")
+            data = data.Replace("<topic ", "<concept ")
             data = data.Replace("/topic>", "/concept>")
             data = data.Replace("topic.dtd", "concept.dtd")
             data = data.Replace(".dita""", ".xml""")
@@ -1162,6 +1169,7 @@ READERROR:
             data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
             data = data.Replace("<body", "<conbody")
             data = data.Replace("/body>", "/conbody>")
+            data = data.Replace("<topic ", "<concept ")
             data = data.Replace("/topic>", "/concept>")
             data = data.Replace("topic.dtd", "concept.dtd")
             data = data.Replace(".dita""", ".xml""")
@@ -1170,6 +1178,10 @@ READERROR:
             writer.WriteLine(data)
             writer.Close()
         Next
+        Exit Sub
+READERROR:
+        If Err.Number = 76 Then Resume Next
+        Throw Err.GetException()
     End Sub
 
     ''' <summary>
@@ -1294,9 +1306,8 @@ READERROR:
         My.Computer.FileSystem.DeleteDirectory(topicsPath, FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
         Exit Sub
 READERROR:
-        On Error Resume Next
-        ' Error 57 is reported to the user as duplicate files, and any other error is dropped
-        ' silently.
+        ' Error 57 is reported to the user as duplicate files, and any other error is shown with its
+        ' number.
         Select Case Err.Number
             Case 0
                 Resume Next
@@ -1307,8 +1318,9 @@ READERROR:
                        "to be moved to: " & ControlChars.NewLine & "     " & Me.txtLocationOfConvertFiles.Text & "\concepts" & ControlChars.NewLine & _
                        "and then move them manually.", MsgBoxStyle.Exclamation, "SelvoTix DITA Tools - Duplicate files found")
             Case Else
-
+                MsgBox(Err.Number & ": " & Err.Description)
         End Select
+        On Error Resume Next
     End Sub
 
     ''' <summary>
@@ -1344,7 +1356,6 @@ READERROR:
         Next
         Exit Sub
 READERROR:
-        On Error Resume Next
         ' Codes 0, 20 and 76 resume after the failing statement. Any other code is shown and ends
         ' this step.
         Select Case Err.Number
@@ -1357,6 +1368,7 @@ READERROR:
             Case Else
                 MsgBox(Err.Number & ": " & Err.Description)
         End Select
+        On Error Resume Next
     End Sub
 
     ''' <summary>

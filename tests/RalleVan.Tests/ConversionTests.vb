@@ -13,7 +13,7 @@ Public Class ConversionTests
             {"topics/about.dita", "<?xml version=""1.0""?>" & vbLf & "<!DOCTYPE topic PUBLIC ""-//OASIS//DTD DITA Topic//EN"" ""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd"">" & vbLf &
                 "<topic id=""about""><title>About</title><body><p conref=""../conrefs/shared.dita#shared/p1""/></body></topic>"},
             {"tasks/setup.dita", "<task id=""taskId""><title>Setup</title><taskbody><steps><step><cmd>Go</cmd></step></steps></taskbody></task>"},
-            {"references/ref.dita", "<reference id=""referenceId""><title>Ref</title><refbody/></reference>"},
+            {"references/ref.dita", "<topic id=""referenceId""><title>Ref</title><body/></topic>"},
             {"conrefs/shared.dita", "<topic id=""shared""><title>Shared</title><body><p id=""p1"">Shared</p></body></topic>"},
             {"maps/main.ditamap", "<map><title>Main</title><topicref href=""../concepts/intro.dita""/><topicref href=""../tasks/setup.dita""/><topicref href=""sub.ditamap"" format=""ditamap""/></map>"},
             {"images/fig.png", "png"}}
@@ -54,7 +54,10 @@ Public Class ConversionTests
                        ' Placeholder ids: the file's own name.
                        Assert.Equal("intro", Parse(Path.Combine(folder, "concepts/intro")).DocumentElement.GetAttribute("id"))
                        Assert.Equal("setup", Parse(Path.Combine(folder, "tasks/setup")).DocumentElement.GetAttribute("id"))
-                       Assert.Equal("ref", Parse(Path.Combine(folder, "references/ref")).DocumentElement.GetAttribute("id"))
+                       Dim ref As XmlDocument = Parse(Path.Combine(folder, "references/ref"))
+                       Assert.Equal("ref", ref.DocumentElement.GetAttribute("id"))
+                       ' A generic topic among the references becomes a concept, start and end tag.
+                       Assert.Equal("concept", ref.DocumentElement.Name)
                        Assert.Equal("shared", Parse(Path.Combine(folder, "conrefs/shared")).DocumentElement.GetAttribute("id"))
                        ' A topic becomes a concept, with its DTD address quoted.
                        Assert.Equal("concept", about.DocumentElement.Name)
@@ -95,31 +98,80 @@ Public Class ConversionTests
                    End Sub)
     End Sub
 
-    <Fact>
-    Public Sub AnEmptyBoxIsWarnedAboutAndChangesNothing_ALaterFolderConverts()
-        RunProgram(Sub()
-                       Dim home As New frmHome
-                       home.Show()
-                       home.btnContentConvert.PerformClick()
-                       home.txtLocationOfConvertFiles.Text = ""
-                       Dim before As String() = Directory.GetFileSystemEntries(".")
-                       Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
-                           home.btnBeginConversion.PerformClick()
-                           Assert.Equal({"You must select the location of the files to convert."}, answerer.Seen)
-                           Application.DoEvents()
-                       End Using
-                       Assert.Equal(before, Directory.GetFileSystemEntries("."))
-                       Assert.Equal("Select the location of the files to convert.  -->", home.txtLocationOfConvertFiles.Text)
-                       Assert.Equal(Color.Red, home.txtLocationOfConvertFiles.ForeColor)
-                       Assert.True(home.btnBeginConversion.Enabled)
-                       Assert.False(home.BackgroundWorker1.IsBusy)
+    ''' <summary>Opens the conversion panel of either window and finds its text box and Begin button by name.</summary>
+    Private Shared Function OpenConversion(ByVal window As Type, ByVal panelButton As String, ByRef box As TextBox, ByRef begin As Button) As Form
+        Dim form As Form = CType(Activator.CreateInstance(window), Form)
+        form.Show()
+        CType(form.Controls.Find(panelButton, True)(0), Button).PerformClick()
+        box = CType(form.Controls.Find("txtLocationOfConvertFiles", True)(0), TextBox)
+        begin = CType(form.Controls.Find("btnBeginConversion", True)(0), Button)
+        Return form
+    End Function
 
-                       home.txtLocationOfConvertFiles.Text = NewContentFolder()
+    <Theory>
+    <InlineData(GetType(frmHome), "btnContentConvert")>
+    <InlineData(GetType(Form1), "btnContentConverter")>
+    Public Sub AnEmptyBoxOrAMissingFolderChangesNothing_ALaterFolderConverts(ByVal window As Type, ByVal panelButton As String)
+        RunProgram(Sub()
+                       Dim box As TextBox = Nothing, begin As Button = Nothing
+                       Dim form As Form = OpenConversion(window, panelButton, box, begin)
+                       Dim worker = CType(Field(form, "_BackgroundWorker1"), BackgroundWorker)
+                       box.Text = ""
+                       Dim before As String() = Directory.GetFileSystemEntries(".")
+                       ' The empty box, then the red prompt that it leaves, are each warned about.
+                       For Each attempt In {"", "Select the location of the files to convert.  -->"}
+                           Assert.Equal(attempt, box.Text)
+                           Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
+                               begin.PerformClick()
+                               Assert.Equal({"You must select the location of the files to convert."}, answerer.Seen)
+                               Application.DoEvents()
+                           End Using
+                           Assert.Equal(before, Directory.GetFileSystemEntries("."))
+                           Assert.Equal(Color.Red, box.ForeColor)
+                           Assert.True(begin.Enabled)
+                           Assert.False(worker.IsBusy)
+                       Next
+
+                       ' A folder that is not there is reported (Form1 asks, and Cancel stops) and not created.
+                       Dim missing As String = Path.Combine(NewFolder(), "missing")
+                       box.Text = missing
+                       Using answerer As New DialogAnswerer(Function(f, text) DialogResult.Cancel)
+                           begin.PerformClick()
+                           Application.DoEvents()
+                           Assert.Single(answerer.Seen)
+                           Assert.StartsWith("The expected files or folders were not found in: " & missing, answerer.Seen(0))
+                       End Using
+                       Assert.False(Directory.Exists(missing))
+                       Assert.True(begin.Enabled)
+                       Assert.False(worker.IsBusy)
+
+                       box.Text = NewContentFolder()
                        Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
-                           home.btnBeginConversion.PerformClick()
+                           begin.PerformClick()
                            WaitFor(Function() answerer.Seen.Contains("dlgConversionComplete"))
                            Assert.DoesNotContain("You must select the location of the files to convert.", answerer.Seen)
                        End Using
+                   End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(frmHome), "btnContentConvert")>
+    <InlineData(GetType(Form1), "btnContentConverter")>
+    Public Sub AContentFileThatCannotBeReadStopsTheRunWithItsError_BeginWorksAgain(ByVal window As Type, ByVal panelButton As String)
+        RunProgram(Sub()
+                       Dim box As TextBox = Nothing, begin As Button = Nothing
+                       Dim form As Form = OpenConversion(window, panelButton, box, begin)
+                       box.Text = NewContentFolder()
+                       ' Held open by another program, as an editor may hold it.
+                       Using held As New FileStream(Path.Combine(box.Text, "conrefs", "notes.xml"), FileMode.Create, FileAccess.ReadWrite, FileShare.None)
+                           Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
+                               begin.PerformClick()
+                               WaitFor(Function() answerer.Seen.Count = 2)
+                               Assert.Contains("notes.xml", answerer.Seen(1))
+                           End Using
+                       End Using
+                       Assert.True(begin.Enabled)
+                       Assert.False(form.Controls.Find("picWaitLoader", True)(0).Visible)
                    End Sub)
     End Sub
 
