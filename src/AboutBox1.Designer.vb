@@ -55,7 +55,6 @@ Partial Class AboutBox1
         Me.TableLayoutPanel.Controls.Add(Me.LabelVersion, 1, 1)
         Me.TableLayoutPanel.Controls.Add(Me.LabelCopyright, 1, 2)
         Me.TableLayoutPanel.Controls.Add(Me.LabelCompanyName, 1, 3)
-        Me.TableLayoutPanel.Controls.Add(Me.rtbChangelog, 1, 6)
         Me.TableLayoutPanel.Controls.Add(Me.txtDescription, 1, 4)
         Me.TableLayoutPanel.Controls.Add(Me.OKButton, 2, 5)
         Me.TableLayoutPanel.Controls.Add(Me.btnTextSelect, 2, 4)
@@ -138,8 +137,7 @@ Partial Class AboutBox1
         '
         Me.rtbChangelog.Location = New System.Drawing.Point(68, 283)
         Me.rtbChangelog.Name = "rtbChangelog"
-        Me.TableLayoutPanel.SetRowSpan(Me.rtbChangelog, 2)
-        Me.rtbChangelog.Size = New System.Drawing.Size(53, 13)
+        Me.rtbChangelog.Size = New System.Drawing.Size(366, 148)
         Me.rtbChangelog.TabIndex = 2
         Me.rtbChangelog.Text = ""
         '
@@ -178,6 +176,7 @@ Partial Class AboutBox1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.OKButton
         Me.ClientSize = New System.Drawing.Size(567, 317)
+        Me.Controls.Add(Me.rtbChangelog)
         Me.Controls.Add(Me.TableLayoutPanel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False

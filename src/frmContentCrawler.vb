@@ -28,6 +28,8 @@ Public Class frmContentCrawler
     Private Sub btnCollectContent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCollectContent.Click
         ' Cleared first so a repeated collect does not append to earlier output.
         txtDitamapContents.Text = ""
+        ' A missing or unreadable map is reported instead of ending the program.
+        On Error GoTo ReadError
         Dim xmlr As XmlTextReader = New XmlTextReader(txtDitamap.Text)
         ' Without a resolver the reader does not fetch an external DTD or entities the map refers
         ' to.
@@ -50,7 +52,12 @@ Public Class frmContentCrawler
                     txtDitamapContents.Text = txtDitamapContents.Text & ">"
             End Select
         End While
+        xmlr.Close()
         Console.ReadLine()
+        Exit Sub
+ReadError:
+        MsgBox(Err.Description)
+        If xmlr IsNot Nothing Then xmlr.Close()
     End Sub
 
     Private Sub btnSaveLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveLog.Click

@@ -60,11 +60,20 @@ Public Class WindowTests
                            main.AboutToolStripMenuItem1.PerformClick()
                        End Using
                        Assert.Equal({"About SelvoTix DITA Tools|Version 1.0.2.0", "View About|True", "View Changelog|False"}, shown)
+
+                       ' The other About box shows its changelog where the description stands.
+                       Using box As New AboutBox1
+                           box.Show()
+                           box.btnTextSelect.PerformClick()
+                           Dim description As Point = box.PointToClient(box.txtDescription.PointToScreen(New Point(box.txtDescription.Width \ 2, box.txtDescription.Height \ 2)))
+                           Assert.Same(box.rtbChangelog, box.GetChildAtPoint(description))
+                           Assert.Equal(box.txtDescription.Size, box.rtbChangelog.Size)
+                       End Using
                    End Sub)
     End Sub
 
     <Fact>
-    Public Sub ContentCrawlerListsTheMapsElementsWithTheirAttributes_SaveLogWritesTheListing()
+    Public Sub ContentCrawlerListsTheMapsElementsWithTheirAttributes_SaveLogWritesTheListing_AMissingMapIsReported()
         RunProgram(Sub()
                        Dim map As String = Path.Combine(NewFolder(), "m.ditamap")
                        IO.File.WriteAllText(map, "<map><title>Guide</title><topicref href=""a.xml""/><topicref href=""b.xml"" type=""task""/></map>")
@@ -76,6 +85,11 @@ Public Class WindowTests
                        Next
                        main.btnContentCrawler.PerformClick()
                        Dim crawler As frmContentCrawler = Forms.frmContentCrawler
+                       crawler.txtDitamap.Text = map & ".old"
+                       Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
+                           crawler.btnCollectContent.PerformClick()
+                           Assert.Single(answerer.Seen)
+                       End Using
                        crawler.txtDitamap.Text = map
                        crawler.btnCollectContent.PerformClick()
                        Assert.Equal("<map>" & vbCrLf & "<title>" & vbCrLf & "Guide</title><topicref href=""a.xml"">" & vbCrLf & "<topicref href=""b.xml"" type=""task"">" & vbCrLf & "</map>",
