@@ -86,6 +86,7 @@ Module Module1
             'Set the default Startup Form Value
             SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "FormHome")
         End If
+        FormKey.Close()
 
     End Sub
     'Start class used for displaying the Startup form.

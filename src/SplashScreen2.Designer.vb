@@ -45,7 +45,7 @@ Partial Class SplashScreen2
         Me.Version.Name = "Version"
         Me.Version.Size = New System.Drawing.Size(60, 13)
         Me.Version.TabIndex = 2
-        Me.Version.Text = "Version 2.0"
+        Me.Version.Text = "Version {0}.{1}"
         '
         'picGears
         '

@@ -84,8 +84,9 @@ ErrorHandler:
             Case 5
                 MsgBox("Timeout connecting to server. Please try again later." & vbNewLine & vbNewLine & "If this error persists, please contact Alex Morgan.")
             Case 57
+                ' A version file left from an earlier run is deleted and the download made again.
                 My.Computer.FileSystem.DeleteFile(versionInfoDownloadLocation)
-                Resume Next
+                Resume
             Case Else
                 MsgBox(Err.Number & ": " & Err.Description & vbNewLine & vbNewLine & "If this error persists, please contact Alex Morgan and provide the error number and description.")
         End Select

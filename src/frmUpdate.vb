@@ -127,7 +127,9 @@ Err_Handler:
         DownloadFolder.RootFolder = Environment.SpecialFolder.Personal
         DownloadFolder.ShowDialog()
         If DownloadFolder.SelectedPath <> "" Then
-            fileName = "\RalleVan_" & newVersionStatic & ".exe"
+            ' The version comes from the server, so its path separators are replaced to keep the
+            ' file in the chosen folder.
+            fileName = "\RalleVan_" & newVersionStatic.Replace("\", "_").Replace("/", "_") & ".exe"
             My.Computer.Network.DownloadFile(UpdateLocation, DownloadFolder.SelectedPath & fileName)
             btnUpdate.Visible = False
             btnLater.Text = "Close"
