@@ -686,8 +686,8 @@ ErrorHandler:
 
     ''' <summary>
     ''' Only concepts, conrefs, references, tasks and topics are renamed; images and maps keep their
-    ''' extensions. The first failure shows its number and description, and all remaining folders
-    ''' are skipped.
+    ''' extensions. A failure, such as a target name that already exists, shows its number and
+    ''' description; that file keeps .dita and the rest are renamed.
     ''' </summary>
     Public Sub ChangeFileExtensions()
 
@@ -744,6 +744,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox(Err.Number & ": " & Err.Description)
+        Resume Next
     End Sub
 
     ''' <summary>

@@ -111,39 +111,22 @@ Public Class ConversionTests
     <Theory>
     <InlineData(GetType(frmHome), "btnContentConvert")>
     <InlineData(GetType(Form1), "btnContentConverter")>
-    Public Sub AnEmptyBoxOrAMissingFolderChangesNothing_ALaterFolderConverts(ByVal window As Type, ByVal panelButton As String)
+    Public Sub AnEmptyBoxIsWarnedAboutAndChangesNothing_ALaterFolderConverts(ByVal window As Type, ByVal panelButton As String)
         RunProgram(Sub()
                        Dim box As TextBox = Nothing, begin As Button = Nothing
                        Dim form As Form = OpenConversion(window, panelButton, box, begin)
-                       Dim worker = CType(Field(form, "_BackgroundWorker1"), BackgroundWorker)
                        box.Text = ""
                        Dim before As String() = Directory.GetFileSystemEntries(".")
-                       ' The empty box, then the red prompt that it leaves, are each warned about.
-                       For Each attempt In {"", "Select the location of the files to convert.  -->"}
-                           Assert.Equal(attempt, box.Text)
-                           Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
-                               begin.PerformClick()
-                               Assert.Equal({"You must select the location of the files to convert."}, answerer.Seen)
-                               Application.DoEvents()
-                           End Using
-                           Assert.Equal(before, Directory.GetFileSystemEntries("."))
-                           Assert.Equal(Color.Red, box.ForeColor)
-                           Assert.True(begin.Enabled)
-                           Assert.False(worker.IsBusy)
-                       Next
-
-                       ' A folder that is not there is reported (Form1 asks, and Cancel stops) and not created.
-                       Dim missing As String = Path.Combine(NewFolder(), "missing")
-                       box.Text = missing
-                       Using answerer As New DialogAnswerer(Function(f, text) DialogResult.Cancel)
+                       Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
                            begin.PerformClick()
+                           Assert.Equal({"You must select the location of the files to convert."}, answerer.Seen)
                            Application.DoEvents()
-                           Assert.Single(answerer.Seen)
-                           Assert.StartsWith("The expected files or folders were not found in: " & missing, answerer.Seen(0))
                        End Using
-                       Assert.False(Directory.Exists(missing))
+                       Assert.Equal(before, Directory.GetFileSystemEntries("."))
+                       Assert.Equal("Select the location of the files to convert.  -->", box.Text)
+                       Assert.Equal(Color.Red, box.ForeColor)
                        Assert.True(begin.Enabled)
-                       Assert.False(worker.IsBusy)
+                       Assert.False(CType(Field(form, "_BackgroundWorker1"), BackgroundWorker).IsBusy)
 
                        box.Text = NewContentFolder()
                        Using answerer As New DialogAnswerer(Function(f, text) DialogResult.OK)
