@@ -25,7 +25,7 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.flwToolSelector = New System.Windows.Forms.FlowLayoutPanel()
-        Me.btnRevHistCreator = New System.Windows.Forms.Button()
+        Me.btnDITAOTInstaller = New System.Windows.Forms.Button()
         Me.btnContentConverter = New System.Windows.Forms.Button()
         Me.btnDitavalWizard = New System.Windows.Forms.Button()
         Me.pnlInstaller = New System.Windows.Forms.Panel()
@@ -139,7 +139,7 @@ Partial Class Form1
         'flwToolSelector
         '
         Me.flwToolSelector.AutoScroll = True
-        Me.flwToolSelector.Controls.Add(Me.btnRevHistCreator)
+        Me.flwToolSelector.Controls.Add(Me.btnDITAOTInstaller)
         Me.flwToolSelector.Controls.Add(Me.btnContentConverter)
         Me.flwToolSelector.Controls.Add(Me.btnDitavalWizard)
         Me.flwToolSelector.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
@@ -149,20 +149,20 @@ Partial Class Form1
         Me.flwToolSelector.Size = New System.Drawing.Size(134, 583)
         Me.flwToolSelector.TabIndex = 27
         '
-        'btnRevHistCreator
+        'btnDITAOTInstaller
         '
-        Me.btnRevHistCreator.BackgroundImage = Global.RalleVan.My.Resources.Resources.DITA_xsm
-        Me.btnRevHistCreator.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
-        Me.btnRevHistCreator.FlatAppearance.BorderSize = 0
-        Me.btnRevHistCreator.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnRevHistCreator.Location = New System.Drawing.Point(3, 3)
-        Me.btnRevHistCreator.Name = "btnRevHistCreator"
-        Me.btnRevHistCreator.Size = New System.Drawing.Size(128, 103)
-        Me.btnRevHistCreator.TabIndex = 0
-        Me.btnRevHistCreator.Text = "DITA-OT Installer"
-        Me.btnRevHistCreator.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.btnRevHistCreator.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.btnRevHistCreator.UseVisualStyleBackColor = True
+        Me.btnDITAOTInstaller.BackgroundImage = Global.RalleVan.My.Resources.Resources.DITA_xsm
+        Me.btnDITAOTInstaller.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.btnDITAOTInstaller.FlatAppearance.BorderSize = 0
+        Me.btnDITAOTInstaller.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnDITAOTInstaller.Location = New System.Drawing.Point(3, 3)
+        Me.btnDITAOTInstaller.Name = "btnDITAOTInstaller"
+        Me.btnDITAOTInstaller.Size = New System.Drawing.Size(128, 103)
+        Me.btnDITAOTInstaller.TabIndex = 0
+        Me.btnDITAOTInstaller.Text = "DITA-OT Installer"
+        Me.btnDITAOTInstaller.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.btnDITAOTInstaller.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnDITAOTInstaller.UseVisualStyleBackColor = True
         '
         'btnContentConverter
         '
@@ -991,7 +991,7 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents flwToolSelector As System.Windows.Forms.FlowLayoutPanel
-    Friend WithEvents btnRevHistCreator As System.Windows.Forms.Button
+    Friend WithEvents btnDITAOTInstaller As System.Windows.Forms.Button
     Friend WithEvents btnContentConverter As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -165,7 +165,7 @@ Public Class Form1
     ''' When a version file is found, the group box shrinks to 60 so that only the current-version
     ''' row shows. When none is found, it grows back to 186 to fit the download prompt.
     ''' </summary>
-    Private Sub btnRevHistCreator_Click(sender As Object, e As EventArgs) Handles btnRevHistCreator.Click
+    Private Sub btnDITAOTInstaller_Click(sender As Object, e As EventArgs) Handles btnDITAOTInstaller.Click
 
         With pnlInstaller
             .Visible = True
@@ -363,7 +363,7 @@ ErrorHandler:
 
 #Region "Mouse over effects using the Flow Layout Panel, pnlInstaller and PicBox "
 
-    Private Sub btnRevHistCreator_MouseHover(sender As Object, e As EventArgs) Handles btnRevHistCreator.MouseHover
+    Private Sub btnDITAOTInstaller_MouseHover(sender As Object, e As EventArgs) Handles btnDITAOTInstaller.MouseHover
         With Me
             .pnlInstallerDesc.Visible = True
             .pnlConvertDesc.Visible = False
@@ -1631,7 +1631,7 @@ ErrorHandler:
                                          True)
 
         Using sr As StreamReader = New StreamReader(currentVersion)
-            ' This shared value is also set by btnRevHistCreator_Click from the same kind of
+            ' This shared value is also set by btnDITAOTInstaller_Click from the same kind of
             ' version file.
             CurrentVersionText = sr.ReadLine
         End Using

@@ -15,7 +15,7 @@ Public Class VersionCheckTests
 
     <Theory>
     <InlineData(GetType(frmHome), "btnDITAOTInstaller")>
-    <InlineData(GetType(Form1), "btnRevHistCreator")>
+    <InlineData(GetType(Form1), "btnDITAOTInstaller")>
     Public Sub DitaOtPanelShowsTheInstalledVersionAndTheServersAnswer(ByVal window As Type, ByVal panelButton As String)
         RunProgram(Sub()
                        InstallDitaOt("2.3.1")
