@@ -1056,29 +1056,29 @@ READERROR:
             writer.WriteLine(data)
             writer.Close()
         Next
-        Dim findT As String = "href=""../topics/"
-        Dim rplceT As String = "type=""topic"" href="""
-        Dim findC As String = "href=""../concepts/"
-        Dim rplceC As String = "type=""concept"" href="""
-        Dim findK As String = "href=""../tasks/"
-        Dim rplceK As String = "type=""task"" href="""
-        Dim findR As String = "href=""../references/"
-        Dim rplceR As String = "type=""reference"" href="""
+        Dim topicLink As String = "href=""../topics/"
+        Dim topicType As String = "type=""topic"" href="""
+        Dim conceptLink As String = "href=""../concepts/"
+        Dim conceptType As String = "type=""concept"" href="""
+        Dim taskLink As String = "href=""../tasks/"
+        Dim taskType As String = "type=""task"" href="""
+        Dim refLink As String = "href=""../references/"
+        Dim refType As String = "type=""reference"" href="""
         ' Drops the folder prefix from conrefs. For example, conref="../conrefs/shared.xml#s/p1"
         ' becomes conref="shared.xml#s/p1".
-        Dim findF As String = "conref=""../conrefs/"
-        Dim rplceF As String = "conref="""
+        Dim conrefLink As String = "conref=""../conrefs/"
+        Dim conrefType As String = "conref="""
         files = Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\concepts", "*.xml")
         For Each concept In files
             reader = File.OpenText(concept)
             data = reader.ReadToEnd()
             reader.Close()
 
-            data = data.Replace(findT, rplceT)
-            data = data.Replace(findC, rplceC)
-            data = data.Replace(findK, rplceK)
-            data = data.Replace(findR, rplceR)
-            data = data.Replace(findF, rplceF)
+            data = data.Replace(topicLink, topicType)
+            data = data.Replace(conceptLink, conceptType)
+            data = data.Replace(taskLink, taskType)
+            data = data.Replace(refLink, refType)
+            data = data.Replace(conrefLink, conrefType)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
             data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
@@ -1105,11 +1105,11 @@ READERROR:
             data = reader.ReadToEnd()
             reader.Close()
 
-            data = data.Replace(findT, rplceT)
-            data = data.Replace(findC, rplceC)
-            data = data.Replace(findK, rplceK)
-            data = data.Replace(findR, rplceR)
-            data = data.Replace(findF, rplceF)
+            data = data.Replace(topicLink, topicType)
+            data = data.Replace(conceptLink, conceptType)
+            data = data.Replace(taskLink, taskType)
+            data = data.Replace(refLink, refType)
+            data = data.Replace(conrefLink, conrefType)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
             data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
@@ -1132,11 +1132,11 @@ READERROR:
             data = reader.ReadToEnd()
             reader.Close()
 
-            data = data.Replace(findT, rplceT)
-            data = data.Replace(findC, rplceC)
-            data = data.Replace(findK, rplceK)
-            data = data.Replace(findR, rplceR)
-            data = data.Replace(findF, rplceF)
+            data = data.Replace(topicLink, topicType)
+            data = data.Replace(conceptLink, conceptType)
+            data = data.Replace(taskLink, taskType)
+            data = data.Replace(refLink, refType)
+            data = data.Replace(conrefLink, conrefType)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
             data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
@@ -1159,11 +1159,11 @@ READERROR:
             data = reader.ReadToEnd()
             reader.Close()
 
-            data = data.Replace(findT, rplceT)
-            data = data.Replace(findC, rplceC)
-            data = data.Replace(findK, rplceK)
-            data = data.Replace(findR, rplceR)
-            data = data.Replace(findF, rplceF)
+            data = data.Replace(topicLink, topicType)
+            data = data.Replace(conceptLink, conceptType)
+            data = data.Replace(taskLink, taskType)
+            data = data.Replace(refLink, refType)
+            data = data.Replace(conrefLink, conrefType)
 
             data = data.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
             data = data.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", """topic.dtd""")
