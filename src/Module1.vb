@@ -62,9 +62,9 @@ Module Module1
         End If
 
         ' Gets the DITA-OT location
-        Dim setDitalOT As String = GetSetting("SelvoTix DITA Tools", "Locations", "DITAOT", "")
-        If setDitalOT <> "" Then
-            frmSettings.txtLocationOfDITAOT.Text = setDitalOT
+        Dim setDitaOT As String = GetSetting("SelvoTix DITA Tools", "Locations", "DITAOT", "")
+        If setDitaOT <> "" Then
+            frmSettings.txtLocationOfDITAOT.Text = setDitaOT
         End If
 
     End Sub

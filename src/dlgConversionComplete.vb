@@ -16,7 +16,7 @@ Public Class dlgConversionComplete
         System.Diagnostics.Process.Start("https://wiki.example/wiki/display/IDT/Copying+files+to+the+Vasont+server")
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelLoad.LinkClicked
+    Private Sub LinkLabelLoad_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelLoad.LinkClicked
         System.Diagnostics.Process.Start("https://wiki.example/wiki/display/IDT/Loading+files+into+Vasont")
     End Sub
 

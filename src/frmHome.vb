@@ -339,7 +339,7 @@ Public Class frmHome
     End Sub
 #End Region
 
-#Region " Vasont Current Preparation "
+#Region " Vasont Content Preparation "
 
 #Region " Main Button Activities "
 
