@@ -19,8 +19,6 @@ Public Class Form1
         StatusStrip1.BackColor = Color.FromArgb(232, 236, 240)
 
         'Variables for setting form size and location
-        Dim screenWidth As Integer
-        Dim screenHeight As Integer
         Dim workingRectangle As Rectangle
 
         ' This uses the designer height, before the form is resized below, so it is set again at
@@ -70,7 +68,6 @@ Public Class Form1
 
         'Clear the status strip
         ToolStripStatusLabel1.Text = ""
-        Dim ErrorHit As String = False
 
         ' Set again because the form width changed to 720 after the first assignment.
         With picMenuShadow
@@ -855,12 +852,10 @@ ErrorHandler:
 
         'Declare variables
         Dim filesArray() As String
-        Dim replacementText As String
         Dim contentReader As IO.StreamWriter
         Dim pathReader As IO.StreamReader
         Dim pathReader2 As IO.StreamReader
         Dim pathReader3 As IO.StreamReader
-        Dim pathReader4 As IO.StreamReader
         Dim contentFile As String
         Dim contentText As String
         Dim conceptFile As String
@@ -869,7 +864,6 @@ ErrorHandler:
         Dim conceptText As String
         Dim conrefFile As String
         Dim conrefReader As IO.StreamWriter
-        Dim conrefFileReader As IO.StreamReader
         Dim conrefText As String
         Dim referenceFile As String
         Dim referenceReader As IO.StreamWriter
@@ -1324,7 +1318,6 @@ ErrorHandler:
 
 
         Dim conceptLocation As String = txtLocationOfConvertFiles.Text & "\concepts"
-        Dim conceptFile As String
         Dim topicLocation As String = txtLocationOfConvertFiles.Text & "\topics"
         Dim topicFile As String
         Dim fileName As String

@@ -15,8 +15,8 @@ Public Class frmCheckForUpdate
         ' Center the box
         Dim desktopSize As Rectangle
         desktopSize = Screen.PrimaryScreen.WorkingArea()
-        Me.Top = CDbl(desktopSize.Height / 2) - CDbl(Me.Height / 2)
-        Me.Left = CDbl(desktopSize.Width / 2) - CDbl(Me.Width / 2)
+        Me.Top = desktopSize.Height / 2 - Me.Height / 2
+        Me.Left = desktopSize.Width / 2 - Me.Width / 2
 
         ' Call the function that does the work
         CheckForNewVersionOfDITATools(currentVersion:=Application.ProductVersion, newVersionDownloadLink:="http://docs.example/Help/SelvoTix_Tools/RalleVan/release/setup.exe", versionInfoLink:="http://docs.example/Help/SelvoTix_Tools/RalleVan/release/versioninfo.txt", versionInfoDownloadLocation:="C:\temp\versioninfo.txt")
@@ -49,7 +49,7 @@ Public Class frmCheckForUpdate
                         .lblMessage.Text = "New version available:" & sLine & vbNewLine & "Do you wish to download it?"
                         .picProgress.Visible = False
                     End With
-                    nResponse = MsgBox("New version available: " & sLine & vbNewLine & "Do you wish to download it?", 4)
+                    nResponse = MsgBox("New version available: " & sLine & vbNewLine & "Do you wish to download it?", MsgBoxStyle.YesNo)
                     If nResponse = vbYes Then
                         folderBrowser = New FolderBrowserDialog
                         folderBrowser.ShowDialog()

@@ -5,7 +5,7 @@ Public Class frmContentCrawler
         Dim myStream As System.IO.Stream
         ' Closed right after opening, so the chosen file is not held open.
         myStream = OpenFileDialog1.OpenFile()
-        txtDitamap.Text = OpenFileDialog1.FileName.ToString
+        txtDitamap.Text = OpenFileDialog1.FileName
         If (myStream IsNot Nothing) Then
             myStream.Close()
         End If

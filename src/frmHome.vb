@@ -292,8 +292,6 @@ Public Class frmHome
             btnDownloadDITAOT.Visible = True
             With grpDITAOTUpdates
                 .Size = New Size(555, 186)
-                .Size = New Size(555, 186)
-                .Size = New Size(555, 186)
             End With
             With lblNoDITAOTFound
                 .Text = "Unable to locate a version of DITA-OT Installer." & ControlChars.NewLine & "Please download the latest version."
@@ -1193,7 +1191,6 @@ READERROR:
     ''' </summary>
     Sub ReplaceGenericTopicId()
         On Error Resume Next
-        Dim FolderPath As String = Me.txtLocationOfConvertFiles.Text
         Dim files() As String = Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\concepts", "*.xml")
         Dim fileName As String
         Dim concept As String

@@ -31,14 +31,12 @@ Public Class frmTips
 
     Private Sub chkShowOnStartup_CheckedChanged(sender As Object, e As EventArgs) _
     Handles chkShowOnStartup.CheckedChanged
-        Dim blnChecked As Boolean = True
-
         Select Case chkShowOnStartup.Checked  'Determines if checkbox is checked or unchecked.
             Case False
                 'Delete setting if unchecked.
                 DeleteSetting("SelvoTix DITA Tools", "Tips", "Startup")
 
-            Case blnChecked
+            Case True
                 'Save setting if checked.
                 SaveSetting("SelvoTix DITA Tools", "Tips", "Startup", 1)
 

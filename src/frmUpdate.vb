@@ -16,17 +16,13 @@ Public Class frmUpdate
         On Error Resume Next
 
 
-        Dim site As String
-        Dim setup As String
         Dim VersionInfoLink As String
         Dim SetupFile As String
         Dim VersionInfoFile As String
-        Dim currentVersion As String
 
         VersionInfoLink = "http://documentation.example/Help/SelvoTix_Tools/RalleVan/release/versioninfo.txt"
         SetupFile = "http://documentation.example/Help/SelvoTix_Tools/RalleVan/release/setup.exe"
         VersionInfoFile = "C:\temp\versioninfo.txt"
-        currentVersion = Application.ProductVersion
 
         lblLatestVersion.Text = "A new version of SelvoTix DITA Tools is available: "
         pbWait.Visible = False
