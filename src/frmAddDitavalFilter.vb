@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Net
 Public Class frmAddDitavalFilter
 
-    Dim streamer As StreamReader
     Private Sub frmAddDitavalFilter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         OpenProductList()
         ' Read in the existing list of audience values from the USER registry
