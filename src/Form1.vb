@@ -127,24 +127,14 @@ Public Class Form1
     ''' are stripped last, once nothing else needs to find *.xml.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        'Check to see if they specifically selected a location to convert files from
-        If txtLocationOfConvertFiles.Text = "" Then
-            MsgBox("You must select the location of the files to convert.", MsgBoxStyle.Exclamation)
-            With txtLocationOfConvertFiles
-                .Text = "Select the location of the files to convert.  -->"
-                .TextAlign = HorizontalAlignment.Right
-                .ForeColor = Color.Red
-            End With
-            Exit Sub
-        Else
-            ChangeFileExtensions()  'Changes .dita extension to .xml
-            RemoveReadOnlyStatus()  'Removes the readonly status from files
-            MoveAllTopicFiles()
-            ProcessContentFiles()   'Process .xml content files
-            ReplaceGenericTopicId() 'Replace genericId with actual file name without the file extension name
-            ProcessDitamaps()
-            RemoveXmlExtensions()   'Removes the .xml extension at the end of file names, leaving the extension intact
-        End If
+        ' btnBeginConversion_Click starts this only for a chosen folder.
+        ChangeFileExtensions()  'Changes .dita extension to .xml
+        RemoveReadOnlyStatus()  'Removes the readonly status from files
+        MoveAllTopicFiles()
+        ProcessContentFiles()   'Process .xml content files
+        ReplaceGenericTopicId() 'Replace genericId with actual file name without the file extension name
+        ProcessDitamaps()
+        RemoveXmlExtensions()   'Removes the .xml extension at the end of file names, leaving the extension intact
     End Sub
 #End Region
 
@@ -240,7 +230,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This undoes the red, right-aligned warning that DoWork shows when no location was given.
+    ''' This undoes the red, right-aligned warning that btnBeginConversion_Click shows when no
+    ''' location was given.
     ''' </summary>
     Private Sub btnSelectConvertFileLocation_Click(sender As Object, e As EventArgs) Handles btnSelectConvertFileLocation.Click
         'Reset the text and text color in txtLocationOfConverts

@@ -800,21 +800,15 @@ DirRoutine_Err:
     ''' stripped last, because after that no step can find the files.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ' Empty text, or the red prompt written by btnBeginConversion_Click, means no folder was
-        ' chosen, and nothing is changed on disk.
-        If txtLocationOfConvertFiles.Text = "" Or txtLocationOfConvertFiles.Text = "Select the location of the files to convert.  -->" Then
-            LocationOfConvertFiles = False
-            Exit Sub
-        Else
-            'modules
-            ChangeFileExtensions()
-            RemoveReadOnlyStatus()
-            MoveAllTopicFiles()
-            ProcessContentFiles()
-            ReplaceGenericTopicId()
-            ProcessDitamaps()
-            RemoveXmlExtensions()
-        End If
+        ' btnBeginConversion_Click starts this only for a chosen folder.
+        'modules
+        ChangeFileExtensions()
+        RemoveReadOnlyStatus()
+        MoveAllTopicFiles()
+        ProcessContentFiles()
+        ReplaceGenericTopicId()
+        ProcessDitamaps()
+        RemoveXmlExtensions()
     End Sub
 
     ''' <summary>
